@@ -1,0 +1,102 @@
+Option Strict Off
+Option Explicit On
+
+Imports Microsoft.Office.Interop
+Imports SafeguardSend.SafeguardSendShared
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class frmEditRule
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Stays Nothing unless the form creates a container, so any code that disposes it must check
+    ''' for Nothing first.
+    ''' </summary>
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents lblActionDisplayGridDefaultButton As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents cboActionDisplayGridDefaultButton As C1.Win.C1List.C1Combo
+    Friend WithEvents txtActionDisplayGridMessageToDisplay As C1.Win.C1Input.C1TextBox
+    Friend WithEvents lblActionDisplayGridMessageToDisplay As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents lblActionDisplayGridButtons As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents cboActionDisplayGridButtons As C1.Win.C1List.C1Combo
+    Friend WithEvents chkConditionAnySend As System.Windows.Forms.CheckBox
+    Friend WithEvents lblConditionHasNumberAttachments As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents txtConditionAttachmentBodiesContain As C1.Win.C1Input.C1TextBox
+    Friend WithEvents lblActionStandardSubstitutionInstructions As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents lblActionSimpleSubstitutionInstructions As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents lblActionHTMLSubstitutionInstructions As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents cmdActionHTMLChooseFile As C1.Win.C1Input.C1Button
+    ''' <summary>
+    ''' Only the HTML group adds a path box and a file button beside its message box, so code shared
+    ''' across styles cannot assume that pair exists for the other styles.
+    ''' </summary>
+    Friend WithEvents txtActionDisplayHTMLPathToFile As C1.Win.C1Input.C1TextBox
+    Friend WithEvents lblActionDisplayHTMLDefaultButton2 As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents lblActionDisplayHTMLDefaultButton As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents cboActionDisplayHTMLDefaultButton As C1.Win.C1List.C1Combo
+    Friend WithEvents lblActionDisplayHTMLPathToFile As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents lblActionDisplayHTMLButtons As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents cboActionDisplayHTMLButtons As C1.Win.C1List.C1Combo
+    Friend WithEvents cboActionAddTextToSubjectStyle As C1.Win.C1List.C1Combo
+    Friend WithEvents lblActionAddTextToSubject As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents txtActionAddTextToSubject As C1.Win.C1Input.C1TextBox
+    Friend WithEvents C1SuperLabel1 As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents txtConditionDomainToMatch As C1.Win.C1Input.C1TextBox
+    Friend WithEvents lblActionDisplayStandardButtonInstructions As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents lblActionDisplaySimpleButtonInstructions As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents lblActionDisplayGridButtonInstructions As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents lblActionDisplayHTMLButtonInstructions As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents txtActionDisplayHTMLMessageToDisplay As C1.Win.C1Input.C1TextBox
+    Friend WithEvents lblActionDisplayHTMLMessageToDisplay As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents cboConditionHasAttachmentMatchType As C1.Win.C1List.C1Combo
+    Friend WithEvents C1SuperLabel2 As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents btnActionCCBCCSelect As C1.Win.C1Input.C1Button
+    Friend WithEvents cboActionCCBCC As C1.Win.C1List.C1Combo
+    Friend WithEvents lblActionCCBCC As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents txtActionCCBCCRecipients As C1.Win.C1Input.C1TextBox
+    Friend WithEvents chkActionCCBCCWanted As System.Windows.Forms.CheckBox
+    Friend WithEvents C1SuperLabel3 As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents C1SuperLabel4 As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents cboConditionSubjectContainsType As C1.Win.C1List.C1Combo
+    Friend WithEvents C1DockingTabPage1 As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents C1SuperLabel5 As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents lblActionDisplayBasicButtonInstructions As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents lblActionDisplayBasicDefaultButton2 As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents lblActionDisplayBasicDefaultButton As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents cboActionDisplayBasicDefaultButton As C1.Win.C1List.C1Combo
+    Friend WithEvents txtActionDisplayBasicMessageToDisplay As C1.Win.C1Input.C1TextBox
+    Friend WithEvents lblActionDisplayBasicMessageToDisplay As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents lblActionDisplayBasicButtons As C1.Win.C1SuperTooltip.C1SuperLabel
+    Friend WithEvents cboActionDisplayBasicButtons As C1.Win.C1List.C1Combo
+    Friend WithEvents cboConditionBodyContainsType As C1.Win.C1List.C1Combo
+
+    ''' <summary>
+    ''' Private constants are fixed when the class is built and are visible only inside this class.
+    ''' Changing either value needs a rebuild.
+    ''' </summary>
+    Private Const m_friendlyName As String = "Safeguard Send"
+    Private Const m_section As String = "SafeguardSend"
+
+    ''' <summary>
+    ''' RaiseEvent on this event does nothing when no handler is attached, so the form can raise it
+    ''' even if no caller subscribed.
+    ''' </summary>
+    Public Event AllDone As AllDoneEventHandler
+
+    ''' <summary>
+    ''' Starts as Nothing. Any member access before it is assigned throws a NullReferenceException.
+    ''' </summary>
+    Private m_olNamespace As Outlook.NameSpace
+    ''' <summary>
+    ''' Starts as Nothing like the namespace field, so the same rule applies before assignment.
+    ''' </summary>
+    Private m_rule As CRule
+    ''' <summary>
+    ''' Starts at 0, which matches no MsgBoxResult member: OK is 1, Cancel 2, and the rest run up to
+    ''' No at 7. Reading it before it is set gives a value that equals neither OK nor Cancel.
+    ''' </summary>
+    Private m_result As MsgBoxResult
+
+End Class
