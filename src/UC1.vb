@@ -571,7 +571,7 @@ ErrHandler:     ' Error-handling routine.
             grdSafeguardSendRules.AddItem(t_line)
             t_rule = Nothing
 
-            grdSafeguardSendRules.AutoSizeRow(i)
+            grdSafeguardSendRules.AutoSizeRow(i + 1)
 
 
         Next i
@@ -772,6 +772,10 @@ ErrHandler:     ' Error-handling routine.
         SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "LockedRulesCount", txtLockedRules.Text)
         SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "UserAcknowledgeWanted", CStr(chkUserAcknowledgeWanted.Checked))
         SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "FormsList", txtFormsList.Text)
+
+        SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "ReportingWanted", CStr(ChkEnableReportingLogWanted.Checked))
+        SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "ReportingLogDirectory", TxtReportingLogDirectory.Text)
+        SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "ReportingCSVFilePath", TxtReportingCSVFilePath.Text)
 
         'Mark as clean.
         m_isDirty = False
@@ -1185,9 +1189,8 @@ ErrHandler:     ' Error-handling routine.
         If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
             If FolderBrowserDialog1.SelectedPath.Length > 0 Then
                 ' The trailing separator is needed because the log path is formed by appending the
-                ' file name directly to this directory. Apply in this class does not store this
-                ' text; BtnExportData_Click and BtnClearLog_Click read the stored
-                ' ReportingLogDirectory setting.
+                ' file name directly to this directory. Apply stores this text as the
+                ' ReportingLogDirectory setting that BtnExportData_Click and BtnClearLog_Click read.
                 TxtReportingLogDirectory.Text = ConvertToUncPath(FolderBrowserDialog1.SelectedPath) & "\"
             End If
         End If

@@ -208,7 +208,7 @@ ErrHandler:
         Me.Close()
     End Sub
 
-    Private Sub frmEditRule_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmEditRule_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error GoTo ErrHandler
         Dim oConds As CConditions
         Dim oActs As CActions

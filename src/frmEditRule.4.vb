@@ -362,7 +362,7 @@ ErrHandler:
         objKeywords = New CKeywords
         ' The current entries are preloaded so the dialog shows the existing recipients.
         objKeywords.KeywordList = myRecipients
-        For iCount = 1 To objKeywords.PhraseCount
+        For iCount = 0 To objKeywords.PhraseCount - 1
             myEntry = objKeywords.PhraseItem(iCount)
 
             objRDOContact = objRDORecips.Add(myEntry)
