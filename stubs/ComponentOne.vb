@@ -532,13 +532,21 @@ Namespace C1.Win.C1FlexGrid
             Next
         End Sub
 
-        ' Fits the row's height to its text; row 0 is the header row.
+        ' Fits the row's height to its text, wrapped at each column's width; row 0 is the header row.
         Public Sub AutoSizeRow(row As Integer)
             If row = 0 Then
                 AutoResizeColumnHeadersHeight()
-            Else
-                AutoResizeRow(row - 1, DataGridViewAutoSizeRowMode.AllCells)
+                Return
             End If
+            Dim height As Integer = RowTemplate.Height
+            For Each cell As DataGridViewCell In DataRows(row - 1).Cells
+                If cell.Visible Then
+                    Dim fits As Size = TextRenderer.MeasureText(CStr(cell.FormattedValue), cell.InheritedStyle.Font,
+                                                                New Size(cell.OwningColumn.Width - 2, 0), TextFormatFlags.WordBreak)
+                    height = Math.Max(height, fits.Height + 4)
+                End If
+            Next
+            DataRows(row - 1).Height = height
         End Sub
 
         Friend ReadOnly Property DataRows As DataGridViewRowCollection

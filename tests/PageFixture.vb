@@ -114,6 +114,17 @@ Public MustInherit Class PageFixture
         Return t_messages
     End Function
 
+    ' Presses the dialog's button that shows this text.
+    Protected Shared Sub Press(dialog As Control, text As String)
+        For Each t_child As Control In dialog.Controls
+            If TypeOf t_child Is Button AndAlso t_child.Text = text Then
+                CType(t_child, Button).PerformClick()
+                Return
+            End If
+            Press(t_child, text)
+        Next
+    End Sub
+
     ' Calls a control's protected On... method, as a user's move, key or click would.
     Protected Shared Sub Raise(target As Control, onMethod As String, e As EventArgs)
         Dim t_method As MethodInfo = Nothing

@@ -101,9 +101,14 @@ Public Class PageJobTests
         Assert.Equal(3, t_editor.dockingTabStyles.SelectedIndex)
         Assert.EndsWith("WarningContents-SafeguardSend.html", t_editor.txtActionDisplayHTMLPathToFile.Text)
 
+        Dim t_template As String = t_editor.txtActionDisplayHTMLPathToFile.Text
+        t_editor.vsIndexTab.SelectedIndex = 1
+        Assert.Empty(Answering(AddressOf t_editor.cmdActionHTMLChooseFile.PerformClick, Sub(dialog) Press(dialog, "Open")))
+        Assert.Equal(IO.Path.GetDirectoryName(t_template), Stored("MRUPath"))
+        Assert.Equal(t_template.Replace("\", "/"), t_editor.txtActionDisplayHTMLPathToFile.Text)
+
         Dim t_shown As String = Nothing
         t_editor.txtActionCCBCCRecipients.Text = "ann@acme.com; bob@acme.com"
-        t_editor.vsIndexTab.SelectedIndex = 1
         Answering(AddressOf t_editor.btnActionCCBCCSelect.PerformClick,
                   Sub(dialog)
                       Dim t_lines As TextBox = CType(dialog.Controls.Find("txtRecipients", True)(0), TextBox)
@@ -126,6 +131,8 @@ Public Class PageJobTests
         t_page.TxtReportingLogDirectory.Text = "/tmp/logs\"
         Assert.True(Page.Dirty)
         Assert.Equal(1, Host.StatusChanges)
+        CType(t_page.grdSafeguardSendRules, DataGridView).Columns(1).Width = 200
+        Assert.Equal(2, Host.StatusChanges)
 
         Page.Apply()
 
@@ -133,7 +140,7 @@ Public Class PageJobTests
         Assert.Equal("IPM.Note.Other", Stored("FormsList"))
         Assert.Equal("True", Stored("ReportingWanted"))
         Assert.Equal("/tmp/logs\", Stored("ReportingLogDirectory"))
-        Assert.Equal(CStr(t_page.grdSafeguardSendRules.Cols(1).Width), Stored("WidthConditions"))
+        Assert.Equal("200", Stored("WidthConditions"))
     End Sub
 
     <Fact>

@@ -19,7 +19,7 @@ Public Class ReportingTests
 
         t_page.vsIndexTab1.SelectedTab = t_page.C1DockingTabPage4
         t_page.FolderBrowserDialog1.SelectedPath = m_folder
-        Dim t_errors As List(Of String) = Answering(AddressOf t_page.BtnBrowse.PerformClick, AddressOf PressOk)
+        Dim t_errors As List(Of String) = Answering(AddressOf t_page.BtnBrowse.PerformClick, Sub(dialog) Press(dialog, "OK"))
         Assert.Empty(t_errors)
         Assert.Equal(m_folder & "\", t_page.TxtReportingLogDirectory.Text)
         t_page.TxtReportingCSVFilePath.Text = IO.Path.Combine(m_folder, "report.csv")
@@ -60,10 +60,6 @@ Public Class ReportingTests
         Assert.True(t_page.IsInDateRange(#2026-03-31 23:00:00#, t_start, t_end))
         Assert.False(t_page.IsInDateRange(#2026-02-28 23:59:00#, t_start, t_end))
         Assert.False(t_page.IsInDateRange(#2026-04-01#, t_start, t_end))
-    End Sub
-
-    Private Shared Sub PressOk(dialog As Form)
-        dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
     End Sub
 
     Public Overrides Sub Dispose()
