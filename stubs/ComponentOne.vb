@@ -3,8 +3,6 @@
 ' members that the property page and the rule editor use. Settings that only change the look are
 ' kept as plain properties and change nothing on screen.
 
-Imports System.ComponentModel
-
 Namespace C1.Win.C1Input
 
     Public Enum VisualStyle

@@ -2,8 +2,6 @@
 ' It answers only "select * from Win32_LogicalDisk", from this machine's drives; any other query
 ' gives an empty result.
 
-Imports System.IO
-
 Namespace System.Management
 
     Public Class ObjectQuery

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports SafeguardSend.SafeguardSendShared
 
 ''' <summary>
