@@ -14,9 +14,7 @@ Public Class CYSUtil
     ' ***********************************************************************************
     ' Function: YSUtil_MsgBox
     ' Purpose:  Show a message and return the button the user chose.
-    ' Notes:    Callers pass vbOKOnly, MsgBoxStyle values or MsgBoxResult.Ok; with Option Strict
-    '           off they all convert to MsgBoxStyle by number (so MsgBoxResult.Ok, 1, means
-    '           OkCancel).
+    ' Notes:    Callers pass vbOKOnly or MsgBoxStyle values.
     ' ***********************************************************************************
     Public Shared Function YSUtil_MsgBox(ByVal prompt As String, ByVal buttons As MsgBoxStyle, ByVal title As String) As MsgBoxResult
 

@@ -443,7 +443,7 @@ ErrHandler:     ' Error-handling routine.
         Dim t_string As String = "Error occurred.  " & _
                                  "Reason: " & Err.Description
 
-        YSUtil_MsgBox(t_string, MsgBoxResult.Ok, "SafeguardSend.UserControl_Show")
+        YSUtil_MsgBox(t_string, MsgBoxStyle.OkOnly, "SafeguardSend.UserControl_Show")
         Exit Sub
 
 
@@ -528,7 +528,7 @@ ErrHandler:     ' Error-handling routine.
         Dim t_string As String = "Error occurred.  " & _
                                  "Reason: " & Err.Description
 
-        YSUtil_MsgBox(t_string, MsgBoxResult.Ok, "SafeguardSend.InitializeGrid")
+        YSUtil_MsgBox(t_string, MsgBoxStyle.OkOnly, "SafeguardSend.InitializeGrid")
         Exit Sub
 
 
@@ -695,7 +695,7 @@ ErrHandler:     ' Error-handling routine.
         Dim t_string As String = "Error occurred.  " & _
                                  "Reason: " & Err.Description
 
-        YSUtil_MsgBox(t_string, MsgBoxResult.Ok, "SafeguardSend.SetHost")
+        YSUtil_MsgBox(t_string, MsgBoxStyle.OkOnly, "SafeguardSend.SetHost")
         Exit Sub
 
 
@@ -951,7 +951,7 @@ ErrHandler:
         t_string = "Error occurred.  " & _
                    "Reason: " & Err.Description
 
-        YSUtil_MsgBox(t_string, MsgBoxResult.Ok, "SafeguardSend.UC1.VisibleChanged")
+        YSUtil_MsgBox(t_string, MsgBoxStyle.OkOnly, "SafeguardSend.UC1.VisibleChanged")
         Exit Sub
 
     End Sub
@@ -1133,7 +1133,7 @@ ErrHandler:
         t_error = "Error occurred.  " & _
                    "Reason: " & Err.Description
 
-        YSUtil_MsgBox(t_error, MsgBoxResult.Ok, "SafeguardSend.UC1.WriteToLog")
+        YSUtil_MsgBox(t_error, MsgBoxStyle.OkOnly, "SafeguardSend.UC1.WriteToLog")
         Exit Sub
 
     End Sub
@@ -1174,7 +1174,7 @@ ErrHandler:     ' Error-handling routine.
         t_string = "Error occurred.  " & _
                    "Reason: " & Err.Description
 
-        YSUtil_MsgBox(t_string, MsgBoxResult.Ok, "SafeguardSend.UC1.ConvertToUncPath")
+        YSUtil_MsgBox(t_string, MsgBoxStyle.OkOnly, "SafeguardSend.UC1.ConvertToUncPath")
 
         Return ""
 
@@ -1201,7 +1201,7 @@ ErrHandler:     ' Error-handling routine.
         t_string = "Error occurred.  " & _
                    "Reason: " & Err.Description
 
-        YSUtil_MsgBox(t_string, MsgBoxResult.Ok, "SafeguardSend.UC1.BtnBrowse_Click")
+        YSUtil_MsgBox(t_string, MsgBoxStyle.OkOnly, "SafeguardSend.UC1.BtnBrowse_Click")
 
         Exit Sub
 
@@ -1233,7 +1233,7 @@ ErrHandler:     ' Error-handling routine.
         t_string = "Error occurred.  " & _
                    "Reason: " & Err.Description
 
-        YSUtil_MsgBox(t_string, MsgBoxResult.Ok, "SafeguardSend.UC1.BtnCSVFilePath_Click")
+        YSUtil_MsgBox(t_string, MsgBoxStyle.OkOnly, "SafeguardSend.UC1.BtnCSVFilePath_Click")
 
         Return
 
@@ -1242,6 +1242,7 @@ ErrHandler:     ' Error-handling routine.
     Private Sub BtnExportData_Click(sender As Object, e As EventArgs) Handles BtnExportData.Click
 
         Dim t_string As String
+        Dim logFileStreamReader As System.IO.StreamReader = Nothing
 
         ' The path comes from the stored ReportingLogDirectory setting, not from the text box. The
         ' file name is appended directly, so the stored directory must end with a separator.
@@ -1274,7 +1275,7 @@ ErrHandler:     ' Error-handling routine.
             table.Columns.Add("ViolationDetails", GetType(System.String))
 
             'Reading the log file
-            Dim logFileStreamReader As System.IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(t_reportingLogPath)
+            logFileStreamReader = My.Computer.FileSystem.OpenTextFileReader(t_reportingLogPath)
             ' Do...Loop Until runs the body before testing, so the first line is used without a
             ' Nothing check. An empty log file fails on the first Split and ends in ErrHandler
             ' with no CSV written.
@@ -1292,7 +1293,7 @@ ErrHandler:     ' Error-handling routine.
                 strArray = logFileStreamReaderLine.Split(";")
 
                 'check the date is in selected datetimepicker range then proceed else ignore.
-                If IsInDateRange(CDate(strArray(0)), DateTimePickerStart.Value, DateTimePickerEnd.Value.AddDays(1)) Then
+                If IsInDateRange(CDate(strArray(0)), DateTimePickerStart.Value, DateTimePickerEnd.Value) Then
 
                     strUserName = strArray(1).Split("=")
                     strEmail = strArray(2).Split("=")
@@ -1426,10 +1427,11 @@ ErrHandler:     ' Error-handling routine.
         Exit Sub
 
 ErrHandler:     ' Error-handling routine.
+        If logFileStreamReader IsNot Nothing Then logFileStreamReader.Close()
         t_string = "Error occurred.  " & _
                    "Reason: " & Err.Description
 
-        YSUtil_MsgBox(t_string, MsgBoxResult.Ok, "SafeguardSend.UC1.BtnExportData_Click")
+        YSUtil_MsgBox(t_string, MsgBoxStyle.OkOnly, "SafeguardSend.UC1.BtnExportData_Click")
 
         Exit Sub
 
@@ -1473,7 +1475,7 @@ ErrHandler:     ' Error-handling routine.
         t_string = "Error occurred.  " & _
                    "Reason: " & Err.Description
 
-        YSUtil_MsgBox(t_string, MsgBoxResult.Ok, "SafeguardSend.UC1.IsInDateRange")
+        YSUtil_MsgBox(t_string, MsgBoxStyle.OkOnly, "SafeguardSend.UC1.IsInDateRange")
         Return False
 
     End Function
@@ -1524,7 +1526,7 @@ ErrHandler:     ' Error-handling routine.
         t_string = "Error occurred.  " & _
                    "Reason: " & Err.Description
 
-        YSUtil_MsgBox(t_string, MsgBoxResult.Ok, "SafeguardSend.UC1.WriteLogData")
+        YSUtil_MsgBox(t_string, MsgBoxStyle.OkOnly, "SafeguardSend.UC1.WriteLogData")
 
         Exit Sub
 
@@ -1622,7 +1624,7 @@ ErrHandler:     ' Error-handling routine.
         t_string = "Error occurred.  " & _
                    "Reason: " & Err.Description
 
-        YSUtil_MsgBox(t_string, MsgBoxResult.Ok, "SafeguardSend.UC1.BtnClearLog_Click")
+        YSUtil_MsgBox(t_string, MsgBoxStyle.OkOnly, "SafeguardSend.UC1.BtnClearLog_Click")
 
         Exit Sub
 

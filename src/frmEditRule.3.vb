@@ -90,10 +90,10 @@ Partial Public Class frmEditRule
         oConds.UserDomains = Trim(txtConditionUserDomains.Text)
 
         oConds.ConditionWanted(CConditions.ConditionEnum.ConditionNumberOfRecipients) = chkConditionNumberOfRecipients.Checked
-        ' The text box value is stored even when the condition is unchecked. For checked
-        ' conditions, the IsNumeric test above has already passed. CInt rounds fractions, so "2.5"
-        ' is stored as 2.
-        oConds.NumberOfRecipients = CInt(txtConditionNumberOfRecipients.Text)
+        ' A number in the text box is stored even when the condition is unchecked; any other text
+        ' keeps the rule's count. For checked conditions, the IsNumeric test above has already
+        ' passed. CInt rounds fractions, so "2.5" is stored as 2.
+        If IsNumeric(txtConditionNumberOfRecipients.Text) Then oConds.NumberOfRecipients = CInt(txtConditionNumberOfRecipients.Text)
         oConds.SeparateDLsWanted = chkConditionSeparateDLsWanted.Checked
 
         oConds.ConditionWanted(CConditions.ConditionEnum.ConditionSendingToDistributionLists) = chkConditionSendingToDistributionLists.Checked
@@ -122,9 +122,9 @@ Partial Public Class frmEditRule
         oConds.AttachmentNameContains = Trim(txtConditionAttachmentNamesContain.Text)
 
         oConds.ConditionWanted(CConditions.ConditionEnum.ConditionHasNumberAttachments) = chkConditionHasNumberAttachments.Checked
-        ' This uses the same rounding as the recipient count. It is stored whether or not the
-        ' condition is checked.
-        oConds.HasNumberOfAttachmentsCount = CInt(txtConditionHasNumberAttachments.Text)
+        ' This uses the same rounding and the same rule as the recipient count: a number is stored
+        ' whether or not the condition is checked.
+        If IsNumeric(txtConditionHasNumberAttachments.Text) Then oConds.HasNumberOfAttachmentsCount = CInt(txtConditionHasNumberAttachments.Text)
         ' The combo's SelectedIndex is stored directly as the enum value. The item order in
         ' LoadAttachmentMatchTypes must therefore stay in step with
         ' CConditions.AttachmentCountMatchType. For example, index 1 is "Equals".
@@ -198,7 +198,7 @@ Partial Public Class frmEditRule
         oActs = Nothing
         Exit Sub
 ErrHandler:
-        CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, MsgBoxResult.Ok, "SafeguardSend.EditRule.Load")
+        CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, MsgBoxStyle.OkOnly, "SafeguardSend.EditRule.Load")
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
@@ -408,7 +408,7 @@ ErrHandler:
 
         Exit Sub
 ErrHandler:
-        CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, MsgBoxResult.Ok, "SafeguardSend.EditRule.Load")
+        CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, MsgBoxStyle.OkOnly, "SafeguardSend.EditRule.Load")
     End Sub
 #End Region
 

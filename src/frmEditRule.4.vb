@@ -29,7 +29,7 @@ Partial Public Class frmEditRule
         Exit Sub
 
 ErrHandler:
-        CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, MsgBoxResult.Ok, m_section & ".cmdActionHTMLChooseFile")
+        CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, MsgBoxStyle.OkOnly, m_section & ".cmdActionHTMLChooseFile")
 
     End Sub
     Public Function LoadFromFile(loadPath As String) As String
@@ -58,7 +58,7 @@ ErrHandler:
             iLine = 6
             OpenFileDialog1.FileName = System.IO.Path.GetFileName(loadPath)
             iLine = 8
-            OpenFileDialog1.InitialDirectory = System.IO.Path.GetDirectoryName(loadPath)
+            If Trim(loadPath) <> "" Then OpenFileDialog1.InitialDirectory = System.IO.Path.GetDirectoryName(loadPath)
             iLine = 10
             OpenFileDialog1.DefaultExt = System.IO.Path.GetExtension(loadPath)
 
@@ -210,7 +210,7 @@ ErrHandler:
 
 
 ErrHandler:
-        CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, MsgBoxResult.Ok, m_section & ".RightAlignment")
+        CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, MsgBoxStyle.OkOnly, m_section & ".RightAlignment")
 
     End Sub
     Private Sub WriteToLog(functionName As String, msg As String, Optional forceIt As Boolean = False)
@@ -309,7 +309,7 @@ ErrHandler:
         Exit Sub
 
 ErrHandler:
-        CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, MsgBoxResult.Ok, m_section & ".AddWildcards")
+        CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, MsgBoxStyle.OkOnly, m_section & ".AddWildcards")
 
     End Sub
     Private Sub btnActionCCBCCSelect_Click(sender As System.Object, e As System.EventArgs) Handles btnActionCCBCCSelect.Click
@@ -398,7 +398,7 @@ ErrHandler:
         Exit Function
 
 ErrHandler:
-        CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, MsgBoxResult.Ok, m_section & ".frmRuleEdit.GetRecipients")
+        CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, MsgBoxStyle.OkOnly, m_section & ".frmRuleEdit.GetRecipients")
 
     End Function
 #End Region

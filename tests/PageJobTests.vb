@@ -103,6 +103,9 @@ Public Class PageJobTests
 
         Dim t_template As String = t_editor.txtActionDisplayHTMLPathToFile.Text
         t_editor.vsIndexTab.SelectedIndex = 1
+        t_editor.txtActionDisplayHTMLPathToFile.Text = ""
+        Assert.Empty(Answering(AddressOf t_editor.cmdActionHTMLChooseFile.PerformClick, Sub(dialog) Press(dialog, "Cancel")))
+        t_editor.txtActionDisplayHTMLPathToFile.Text = t_template
         Assert.Empty(Answering(AddressOf t_editor.cmdActionHTMLChooseFile.PerformClick, Sub(dialog) Press(dialog, "Open")))
         Assert.Equal(IO.Path.GetDirectoryName(t_template), Stored("MRUPath"))
         Assert.Equal(t_template.Replace("\", "/"), t_editor.txtActionDisplayHTMLPathToFile.Text)

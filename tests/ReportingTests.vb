@@ -30,7 +30,8 @@ Public Class ReportingTests
             t_today & ";UserName=ann;Email=ann@acme.com;Rule 1;Details=to x@y.com;Violation=True;Declined=False",
             t_today & ";UserName=ann;Email=ann@acme.com;Rule 2;Details=secret;Violation=True;Declined=True",
             t_today & ";UserName=bob;Email=bob@acme.com;Rule 2;Details=big, file;Violation=False;Declined=False",
-            Date.Today.AddMonths(-2).ToString("yyyy-MM-dd") & ";UserName=cy;Email=cy@acme.com;Rule 1;Details=old;Violation=True;Declined=True"})
+            Date.Today.AddMonths(-2).ToString("yyyy-MM-dd") & ";UserName=cy;Email=cy@acme.com;Rule 1;Details=old;Violation=True;Declined=True",
+            Date.Today.AddDays(1).ToString("yyyy-MM-dd") & ";UserName=dee;Email=dee@acme.com;Rule 1;Details=later;Violation=True;Declined=True"})
         t_page.BtnExportData.PerformClick()
 
         Assert.Equal("Export Done", t_page.lblStat.Text)
@@ -38,6 +39,12 @@ Public Class ReportingTests
             "UserName,Email,Rule1TotalViolations,Rule2TotalViolations,RulesTotalViolations,RulesTotalViolationsDeclines,ViolationDetails",
             "ann,ann@acme.com,1,1,2,1,to x@y.com secret",
             "bob,bob@acme.com,0,0,0,0,""big, file"""}, IO.File.ReadAllLines(IO.Path.Combine(m_folder, "report.csv")))
+
+        ' A line the export can't read ends in an error box, and the log is closed again.
+        IO.File.WriteAllLines(t_log, {t_today & ";UserName=ann"})
+        Assert.Single(Answering(AddressOf t_page.BtnExportData.PerformClick))
+        Using t_stream As New IO.FileStream(t_log, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None)
+        End Using
 
         t_page.BtnClearLog.PerformClick()
         Assert.False(IO.File.Exists(t_log))
