@@ -191,9 +191,9 @@ ErrHandler:     ' Error-handling routine.
 
         On Error GoTo ErrHandler
 
-        ' Column 0 holds the RuleId. RowSel counts the header as row 0, so the first rule is row
-        ' 1.
-        t_ruleId = CInt(grdSafeguardSendRules.Item(grdSafeguardSendRules.RowSel, 0))
+        ' The first column holds the RuleId. RowSel counts the header as row 0, so the first rule
+        ' is row 1.
+        t_ruleId = CInt(grdSafeguardSendRules.Item(grdSafeguardSendRules.RowSel, m_colExecutionOrderId))
 
         m_rule = m_rules.Find(t_ruleId)
 
@@ -275,7 +275,7 @@ ErrHandler:     ' Error-handling routine.
         On Error GoTo ErrHandler
 
         'get the selected RuleID
-        t_ruleId = CInt(grdSafeguardSendRules.Item(grdSafeguardSendRules.RowSel, 0))
+        t_ruleId = CInt(grdSafeguardSendRules.Item(grdSafeguardSendRules.RowSel, m_colExecutionOrderId))
 
 
         m_rule = m_rules.Find(t_ruleId)
@@ -494,27 +494,27 @@ ErrHandler:     ' Error-handling routine.
 
         Dim t_width As Integer
 
-        grdSafeguardSendRules.Cols(0).Caption = "Rule"
-        grdSafeguardSendRules.Cols(0).Name = "Rule"
-        grdSafeguardSendRules.Cols(0).Visible = True
-        grdSafeguardSendRules.Cols(0).DataType = GetType(Integer)
+        grdSafeguardSendRules.Cols(m_colExecutionOrderId).Caption = "Rule"
+        grdSafeguardSendRules.Cols(m_colExecutionOrderId).Name = "Rule"
+        grdSafeguardSendRules.Cols(m_colExecutionOrderId).Visible = True
+        grdSafeguardSendRules.Cols(m_colExecutionOrderId).DataType = GetType(Integer)
         ' Widths stored by Apply are used; 40, 150 and 150 pixels apply when none are stored.
         t_width = CInt(GetSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "WidthRule", 40))
-        grdSafeguardSendRules.Cols(0).Width = t_width
+        grdSafeguardSendRules.Cols(m_colExecutionOrderId).Width = t_width
 
-        grdSafeguardSendRules.Cols(1).Caption = "Conditions"
-        grdSafeguardSendRules.Cols(1).Name = "Conditions"
-        grdSafeguardSendRules.Cols(1).Visible = True
-        grdSafeguardSendRules.Cols(1).DataType = GetType(String)
+        grdSafeguardSendRules.Cols(m_colCondition).Caption = "Conditions"
+        grdSafeguardSendRules.Cols(m_colCondition).Name = "Conditions"
+        grdSafeguardSendRules.Cols(m_colCondition).Visible = True
+        grdSafeguardSendRules.Cols(m_colCondition).DataType = GetType(String)
         t_width = CInt(GetSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "WidthConditions", 150))
-        grdSafeguardSendRules.Cols(1).Width = t_width
+        grdSafeguardSendRules.Cols(m_colCondition).Width = t_width
 
-        grdSafeguardSendRules.Cols(2).Caption = "Actions"
-        grdSafeguardSendRules.Cols(2).Name = "Actions"
-        grdSafeguardSendRules.Cols(2).Visible = True
-        grdSafeguardSendRules.Cols(2).DataType = GetType(String)
+        grdSafeguardSendRules.Cols(m_colAction).Caption = "Actions"
+        grdSafeguardSendRules.Cols(m_colAction).Name = "Actions"
+        grdSafeguardSendRules.Cols(m_colAction).Visible = True
+        grdSafeguardSendRules.Cols(m_colAction).DataType = GetType(String)
         t_width = CInt(GetSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "WidthActions", 150))
-        grdSafeguardSendRules.Cols(2).Width = t_width
+        grdSafeguardSendRules.Cols(m_colAction).Width = t_width
 
         grdSafeguardSendRules.ExtendLastCol = True
 
@@ -757,13 +757,13 @@ ErrHandler:     ' Error-handling routine.
     Public Sub Apply() Implements IModulePropAPI.Apply
 
         'save the column widths
-        SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "WidthRule", CStr(grdSafeguardSendRules.Cols(0).Width))
-        SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "WidthConditions", CStr(grdSafeguardSendRules.Cols(1).Width))
-        SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "WidthActions", CStr(grdSafeguardSendRules.Cols(2).Width))
+        SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "WidthRule", CStr(grdSafeguardSendRules.Cols(m_colExecutionOrderId).Width))
+        SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "WidthConditions", CStr(grdSafeguardSendRules.Cols(m_colCondition).Width))
+        SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "WidthActions", CStr(grdSafeguardSendRules.Cols(m_colAction).Width))
 
         ' Combo text is stored as typed, so formats not in the list are kept too.
-        SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "DateFormat", CStr(cboDateFormat.Text))
-        SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "TimeFormat", CStr(cboTimeFormat.Text))
+        SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "DateFormat", cboDateFormat.Text)
+        SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "TimeFormat", cboTimeFormat.Text)
 
         SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "ShowMultiplePromptsWanted", CStr(chkShowMultiplePromptsWanted.Checked))
         SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "ShowDomainsOnly", CStr(chkShowDomainsOnly.Checked))
@@ -1048,9 +1048,9 @@ ErrHandler:
 
         ' Help texts are keyed by control name so HandleMouseMove can find them from each button's
         ' Name.
-        m_helpTexts.Add(CStr(cmdEmailEdit.Name), YSUtil_GetHelpForControl(m_langStrings, CStr(0)))
-        m_helpTexts.Add(CStr(cmdEmailDelete.Name), YSUtil_GetHelpForControl(m_langStrings, CStr(2)))
-        m_helpTexts.Add(CStr(cmdEmailAdd.Name), YSUtil_GetHelpForControl(m_langStrings, CStr(4)))
+        m_helpTexts.Add(cmdEmailEdit.Name, YSUtil_GetHelpForControl(m_langStrings, "0"))
+        m_helpTexts.Add(cmdEmailDelete.Name, YSUtil_GetHelpForControl(m_langStrings, "2"))
+        m_helpTexts.Add(cmdEmailAdd.Name, YSUtil_GetHelpForControl(m_langStrings, "4"))
 
     End Sub
 
