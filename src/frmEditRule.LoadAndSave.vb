@@ -296,7 +296,7 @@ ErrHandler:
         cboActionDisplayStyleWanted.Text = "Basic"
         ' Tab indexes 0 to 4 follow the order of LoadDisplayStyles: Standard, Simple, Grid, HTML,
         ' Basic. A rule with no saved style opens on the Basic tab.
-        dockingTabStyles.SelectedIndex = 4
+        dockingTabStyles.SelectedIndex = EDisplayStyle.Basic
 
         ' All five style tabs get starter values first. Only the tab for the saved style is then
         ' overwritten, so switching tabs shows sensible entries instead of blanks.
@@ -330,27 +330,27 @@ ErrHandler:
                 cboActionDisplayStandardButtons.Text = FetchButtonText(oActs.DisplayButtons)
                 cboActionDisplayStandardDefaultButton.Text = FetchButtonDefaultText(oActs.DisplayButtonDefault)
                 txtActionDisplayStandardMessageToDisplay.Text = oActs.DisplayPromptText
-                dockingTabStyles.SelectedIndex = 0
+                dockingTabStyles.SelectedIndex = EDisplayStyle.Standard
             ElseIf oActs.DisplayStyleWanted = "Simple" Then
                 cboActionDisplaySimpleButtons.Text = FetchButtonText(oActs.DisplayButtons)
                 cboActionDisplaySimpleDefaultButton.Text = FetchButtonDefaultText(oActs.DisplayButtonDefault)
                 txtActionDisplaySimpleMessageToDisplay.Text = oActs.DisplayPromptText
-                dockingTabStyles.SelectedIndex = 1
+                dockingTabStyles.SelectedIndex = EDisplayStyle.Simple
             ElseIf oActs.DisplayStyleWanted = "Grid" Then
                 cboActionDisplayGridButtons.Text = FetchButtonText(oActs.DisplayButtons)
                 cboActionDisplayGridDefaultButton.Text = FetchButtonDefaultText(oActs.DisplayButtonDefault)
                 txtActionDisplayGridMessageToDisplay.Text = oActs.DisplayPromptText
-                dockingTabStyles.SelectedIndex = 2
+                dockingTabStyles.SelectedIndex = EDisplayStyle.Grid
             ElseIf oActs.DisplayStyleWanted = "HTML" Then
                 cboActionDisplayHTMLButtons.Text = FetchButtonText(oActs.DisplayButtons)
                 cboActionDisplayHTMLDefaultButton.Text = FetchButtonDefaultText(oActs.DisplayButtonDefault)
                 txtActionDisplayHTMLMessageToDisplay.Text = oActs.DisplayPromptText
-                dockingTabStyles.SelectedIndex = 3
+                dockingTabStyles.SelectedIndex = EDisplayStyle.HTML
             ElseIf oActs.DisplayStyleWanted = "Basic" Then
                 cboActionDisplayBasicButtons.Text = FetchButtonText(oActs.DisplayButtons)
                 cboActionDisplayBasicDefaultButton.Text = FetchButtonDefaultText(oActs.DisplayButtonDefault)
                 txtActionDisplayBasicMessageToDisplay.Text = oActs.DisplayPromptText
-                dockingTabStyles.SelectedIndex = 4
+                dockingTabStyles.SelectedIndex = EDisplayStyle.Basic
             End If
         End If
 
@@ -432,7 +432,7 @@ ErrHandler:
         ElseIf buttonText = "Accept/Cancel" Then
             Return MsgBoxStyle.RetryCancel
         ElseIf buttonText = "1" Then
-            Return MsgBoxStyle.OkOnly
+            Return MsgBoxStyle.DefaultButton1
         ElseIf buttonText = "2" Then
             Return MsgBoxStyle.DefaultButton2
         ElseIf buttonText = "3" Then
@@ -462,9 +462,8 @@ ErrHandler:
 
         FetchButtonDefaultText = ""
 
-        ' A stored 0 is read as default button 1, because OkOnly and DefaultButton1 share that
-        ' value. Any value not listed gives an empty string, which leaves the combo blank.
-        If buttonStyle = MsgBoxStyle.OkOnly Then
+        ' Any value not listed gives an empty string, which leaves the combo blank.
+        If buttonStyle = MsgBoxStyle.DefaultButton1 Then
             Return "1"
         ElseIf buttonStyle = MsgBoxStyle.DefaultButton2 Then
             Return "2"
