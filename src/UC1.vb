@@ -25,7 +25,6 @@ Public Class UC1
 
     Private m_isDirty As Boolean
     Private m_initializing As Boolean
-    Private m_folderChanged As Boolean
 
     Private m_lastHotHelp As String
     Private m_errorState As String
@@ -797,7 +796,6 @@ ErrHandler:     ' Error-handling routine.
 
         'Set initializing flag.
         m_initializing = True
-        m_folderChanged = False
 
         vsIndexTab1.SelectedIndex = 0
 
@@ -892,16 +890,13 @@ ErrHandler:     ' Error-handling routine.
     ' ***********************************************************************************
     Public Function SendPropMessage(ByRef theMessage As String, ByRef theData As String) As String Implements IModulePropAPI.SendPropMessage
 
-        Dim t_string As String = "ok"
-
-
         ' Only ResetHelpText is acted on, and every message gets "ok" back. Clearing m_lastHotHelp
         ' makes the next HandleMouseMove set help text even for the same control.
         If theMessage = "ResetHelpText" Then
             m_lastHotHelp = ""
         End If
 
-        Return t_string
+        Return "ok"
 
     End Function
 
@@ -928,7 +923,6 @@ ErrHandler:     ' Error-handling routine.
             If CBool(GetSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "RefreshRulesWanted", "False")) Then
                 SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "RefreshRulesWanted", "False")
 
-                m_rules = Nothing
                 m_rules = New SafeguardSend.SafeguardSendShared.CRules
                 m_rules.Load()
 
@@ -969,11 +963,9 @@ ErrHandler:
 
         m_errorState = ""
 
-        Dim t_controlName As String = ""
-
         ' An empty control name makes HandleMouseMove clear the host's help text and pass on the
         ' new error state.
-        HandleMouseMove(t_controlName)
+        HandleMouseMove("")
 
     End Sub
 
@@ -1368,8 +1360,6 @@ ErrHandler:     ' Error-handling routine.
                         drrowAddNew("UserName") = strUserName(1).Trim
                         strEmail = strArray(2).Split("=")
                         drrowAddNew("Email") = strEmail(1).Trim
-
-                        Dim drrowArr(m_rules.Count) As DataColumn
 
                         ' set the rule counts for the new row
                         For z As Integer = 0 To m_rules.Count - 1 Step 1

@@ -11,10 +11,6 @@ Imports Outlook = Microsoft.Office.Interop.Outlook
 Partial Public Class frmEditRule
     Inherits System.Windows.Forms.Form
 
-#Region "Class Variables"
-    'used for appsetting constants
-#End Region
-
 #Region "Work Child"
     Private Sub cmdActionHTMLChooseFile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdActionHTMLChooseFile.Click
         Dim sPath As String
@@ -36,7 +32,6 @@ ErrHandler:
         Dim settingsPath As String
         Dim result As DialogResult
         Dim retFileName As String
-        Dim iCount As Integer
         Dim iLine As Integer
 
         On Error GoTo ErrHandler
@@ -71,7 +66,6 @@ ErrHandler:
         result = OpenFileDialog1.ShowDialog()
         iLine = 16
         If result = System.Windows.Forms.DialogResult.OK Then
-            iCount = 1
             retFileName = OpenFileDialog1.FileName
             settingsPath = System.IO.Path.GetDirectoryName(retFileName)
             ' The folder is saved as soon as OK is pressed, even if the file then proves locked,
@@ -106,8 +100,6 @@ ErrHandler:
         If System.IO.File.Exists(sFile) Then
             Try
                 Using inputStream As New FileStream(sFile, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
-                    inputStream.Close()
-                    inputStream.Dispose()
                 End Using
             Catch
 
@@ -163,8 +155,7 @@ ErrHandler:
                     'get the width of the rightControl
                     iControlWidth = rightControl.Width
                 Else
-                    'if right-right control, then get the combined widths of the right and righrRight controls
-                    iControlWidth = rightControl.Left - rightRightControl.Right
+                    'if right-right control, then get the combined widths of the right and rightRight controls
                     iControlWidth = rightControl.Width + rightRightControl.Width
                 End If
 
@@ -222,43 +213,28 @@ ErrHandler:
         objLog = Nothing
 
     End Sub
-    Private Sub txtConditionHavingDomains_TextChanged(sender As Object, e As EventArgs) Handles txtConditionHavingDomains.TextChanged
-
-    End Sub
     Private Sub txtConditionHavingDomains_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtConditionHavingDomains.Validating
-        Dim myString As String
-
-        myString = txtConditionHavingDomains.Text
         ' A single "@" anywhere in the field skips wildcarding for the whole field, so full
         ' addresses are kept exact. e.Cancel is never set, so focus always leaves the field.
-        If Not myString.Contains("@") Then
+        If Not txtConditionHavingDomains.Text.Contains("@") Then
             AddWildcards(txtConditionHavingDomains)
         End If
 
     End Sub
     Private Sub txtConditionNotHavingDomains_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtConditionNotHavingDomains.Validating
-        Dim myString As String
-
-        myString = txtConditionNotHavingDomains.Text
-        If Not myString.Contains("@") Then
+        If Not txtConditionNotHavingDomains.Text.Contains("@") Then
             AddWildcards(txtConditionNotHavingDomains)
         End If
 
     End Sub
     Private Sub txtConditionUserDomains_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtConditionUserDomains.Validating
-        Dim myString As String
-
-        myString = txtConditionUserDomains.Text
-        If Not myString.Contains("@") Then
+        If Not txtConditionUserDomains.Text.Contains("@") Then
             AddWildcards(txtConditionUserDomains)
         End If
 
     End Sub
     Private Sub txtConditionDomainToMatch_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtConditionDomainToMatch.Validating
-        Dim myString As String
-
-        myString = txtConditionDomainToMatch.Text
-        If Not myString.Contains("@") Then
+        If Not txtConditionDomainToMatch.Text.Contains("@") Then
             AddWildcards(txtConditionDomainToMatch)
         End If
 
@@ -374,10 +350,8 @@ ErrHandler:
         ' returned.
         bReturn = objRDOSNDlg.Display()
         myName = ""
-        GetRecipients = CStr(bReturn)
         If bReturn Then
             'bReturn is true for OK button and false for Cancel
-            objRDORecips = Nothing
             objRDORecips = objRDOSNDlg.Recipients
             For iCount = 1 To objRDORecips.Count
                 If iCount > 1 Then

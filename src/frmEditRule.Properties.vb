@@ -13,7 +13,6 @@ Partial Public Class frmEditRule
             Return Me.m_rule
         End Get
         Set(value As SafeguardSend.SafeguardSendShared.CRule)
-            Me.m_rule = Nothing
             Me.m_rule = value
         End Set
     End Property
@@ -26,7 +25,6 @@ Partial Public Class frmEditRule
             Return Me.m_olNamespace
         End Get
         Set(value As Microsoft.Office.Interop.Outlook.NameSpace)
-            Me.m_olNamespace = Nothing
             Me.m_olNamespace = value
         End Set
     End Property
