@@ -722,7 +722,7 @@ ErrHandler:     ' Error-handling routine.
     ' Returns:
     ' Notes:    
     ' ***********************************************************************************
-    Public WriteOnly Property Enabled() As Boolean Implements IModulePropAPI.Enabled
+    Public Shadows WriteOnly Property Enabled() As Boolean Implements IModulePropAPI.Enabled
         Set(ByVal Value As Boolean)
 
             Dim t_control As Object
@@ -1538,12 +1538,9 @@ ErrHandler:     ' Error-handling routine.
             If input Is Nothing Then
                 Return String.Empty
             Else
-                ' 1.
-                ' Local variable.
                 Dim containsQuote As Boolean = False
                 Dim containsComma As Boolean = False
 
-                ' 2.
                 ' Loop through each char.
                 Dim length As Integer = input.Length
                 For i As Integer = 0 To length - 1
@@ -1560,13 +1557,11 @@ ErrHandler:     ' Error-handling routine.
                     End If
                 Next
 
-                ' 3.
                 ' Double the quotes inside the input field.
                 If containsQuote AndAlso containsComma Then
                     input = input.Replace("""", """""")
                 End If
 
-                ' 4.
                 ' Quote entire field if it contains a comma.
                 If containsComma Then
                     Return """" & input & """"

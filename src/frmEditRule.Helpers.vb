@@ -145,8 +145,7 @@ ErrHandler:
                 rightControl.Location = New Drawing.Point(leftControl.Location.X + leftControl.Width + 2, rightControl.Location.Y)
                 'if there is a control to the right of the rightControl, then move it along with the right control
                 If Not rightRightControl Is Nothing Then
-                    ' The shift is the new X minus the old X. For example, an old X of 90 gives a
-                    ' shift of 22.
+                    ' The shift is the new X minus the old X.
                     iNewWidth = rightControl.Location.X - iInc
                     rightRightControl.Location = New Drawing.Point(rightRightControl.Location.X + iNewWidth, rightRightControl.Location.Y)
                 End If

@@ -8,10 +8,6 @@ Imports SafeguardSend.SafeguardSendShared
 Partial Public Class frmEditRule
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Stays Nothing unless the form creates a container, so any code that disposes it must check
-    ''' for Nothing first.
-    ''' </summary>
     Private components As System.ComponentModel.IContainer
 
     Friend WithEvents lblActionDisplayGridDefaultButton As C1.Win.C1SuperTooltip.C1SuperLabel
@@ -72,31 +68,13 @@ Partial Public Class frmEditRule
     Friend WithEvents cboActionDisplayBasicButtons As C1.Win.C1List.C1Combo
     Friend WithEvents cboConditionBodyContainsType As C1.Win.C1List.C1Combo
 
-    ''' <summary>
-    ''' Private constants are fixed when the class is built and are visible only inside this class.
-    ''' Changing either value needs a rebuild.
-    ''' </summary>
     Private Const m_friendlyName As String = "Safeguard Send"
     Private Const m_section As String = "SafeguardSend"
 
-    ''' <summary>
-    ''' RaiseEvent on this event does nothing when no handler is attached, so the form can raise it
-    ''' even if no caller subscribed.
-    ''' </summary>
     Public Event AllDone As AllDoneEventHandler
 
-    ''' <summary>
-    ''' Starts as Nothing. Any member access before it is assigned throws a NullReferenceException.
-    ''' </summary>
     Private m_olNamespace As Outlook.NameSpace
-    ''' <summary>
-    ''' Starts as Nothing like the namespace field, so the same rule applies before assignment.
-    ''' </summary>
     Private m_rule As CRule
-    ''' <summary>
-    ''' Starts at 0, which matches no MsgBoxResult member: OK is 1, Cancel 2, and the rest run up to
-    ''' No at 7. Reading it before it is set gives a value that equals neither OK nor Cancel.
-    ''' </summary>
     Private m_result As MsgBoxResult
 
 End Class
