@@ -1,7 +1,7 @@
 Imports SafeguardSend.SafeguardSendShared
 
 ''' <summary>
-''' One test a job of the page (JOBS.md), through the page as the host program joins it.
+''' One test a job of the page, through the page as the host program joins it.
 ''' </summary>
 Public Class PageJobTests
     Inherits PageFixture

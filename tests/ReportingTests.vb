@@ -1,5 +1,5 @@
 ''' <summary>
-''' The Reporting tab (job 10) and the export's rules: per-user counts per rule, totals, declines,
+''' The Reporting tab and the export's rules: per-user counts per rule, totals, declines,
 ''' details and the date range; the CSV's quoting.
 ''' </summary>
 Public Class ReportingTests
