@@ -2,8 +2,6 @@ Option Strict Off
 Option Explicit On
 
 Imports C1.Win.C1Input
-Imports System.Windows.Forms
-Imports System.Drawing
 Imports System.IO
 Imports ElnetoShared
 Imports Outlook = Microsoft.Office.Interop.Outlook
